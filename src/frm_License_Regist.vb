@@ -80,7 +80,7 @@ Public Class frm_License_Regist
             Exit Sub
         Else            '漢字・ひらがな・カタカナ以外があればエラーメッセージ
             For ii = 0 To Len(strTarget) - 1
-                If fnc_IsKanji(strTarget.Substring(ii, 1)) = False Then
+                If cls_Functions.fnc_IsKanji(strTarget.Substring(ii, 1)) = False Then
                     cls_MsgBox.disp_Err_Msg("ユーザー名に漢字・ひらがな・カタカナ以外が含まれています。" & vbCr & vbCr & "ユーザー名には漢字・ひらがな・カタカナを使って下さい。")
                     Is_Input_OK = False
                     Exit Sub
