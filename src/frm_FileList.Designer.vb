@@ -172,6 +172,7 @@ Partial Class frm_FileList
         Me.col_1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.col_1.HeaderText = "選択"
         Me.col_1.Name = "col_1"
+        Me.col_1.ReadOnly = True
         Me.col_1.Width = 40
         '
         'col_2

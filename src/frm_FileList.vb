@@ -422,6 +422,8 @@ Public Class frm_FileList
 
             Try
                 Dim Tempfile As String = CStr(dgv_FileList(6, i).Value)
+                ' Each checked row's own temp file is loaded, then counted and replaced.
+                prc_Show_FileContents(i, Tempfile)
 
                 HitCnt = fnc_CountString(Me.rtx_FileContents.Text, Me.cmb_Before.Text)
                 ' Files with no hit get neither column 7 nor a temp write, so Save skips them.
@@ -438,11 +440,12 @@ Public Class frm_FileList
 
                     Dim StreamWriterObj As StreamWriter
                     Dim str As String = CStr(dgv_FileList(3, i).Value)
-                    ' An empty encoding name falls back to the system default code page.
+                    ' An empty encoding name falls back to the system default code page. Shift_JIS's
+                    ' body name is "iso-2022-jp", so it is written as shift_jis, as prc_Read_File_Encoding reads it.
                     If str = "" Then
                         StreamWriterObj = New StreamWriter(Tempfile, False, Encoding.Default)
                     Else
-                        StreamWriterObj = New StreamWriter(Tempfile, False, Encoding.GetEncoding(str))
+                        StreamWriterObj = New StreamWriter(Tempfile, False, Encoding.GetEncoding(If(str = "iso-2022-jp", "shift_jis", str)))
                     End If
                     StreamWriterObj.Write(rtx_FileContents.Text)
                     StreamWriterObj.Close()

@@ -23,7 +23,12 @@ Public Class frm_WebBrowser
 
     Private Sub TrackBar_Browser_ValueChanged(sender As Object, e As EventArgs) Handles TrackBar_Browser.ValueChanged
         'ブラウザの表示を変更する
-        Dim objWB As Object = WebBrowser1.ActiveXInstance
+        Dim objWB As Object = Nothing
+        Try
+            objWB = WebBrowser1.ActiveXInstance
+        Catch ex As NotSupportedException
+            ' Mono has no ActiveX browser and refuses the reference; that counts as Nothing below.
+        End Try
         ' The slider value, 50 to 150, is the zoom percentage; 100 is normal size.
         Dim flag As Object = TrackBar_Browser.Value
         ' ActiveXInstance is Nothing until the native browser exists, so earlier slider changes
