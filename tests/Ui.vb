@@ -16,6 +16,8 @@ Public Module Ui
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Worker As Thread = StartWorker()
     Private Closer As Windows.Forms.Timer
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private Answer_Failure As Exception
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
@@ -48,6 +50,8 @@ Public Module Ui
                      End Sub)
             done.Wait()
         End Using
+        If failure Is Nothing Then failure = Answer_Failure
+        Answer_Failure = Nothing
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -56,22 +60,31 @@ Public Module Ui
         Answers.Enqueue(handler)
     End Sub
 
-    Private ReadOnly Handled As New HashSet(Of Form)
-
+    ''' <summary>
+    ''' A dialog's answer runs as a posted call, not inside the tick, so that the timer goes on
+    ''' closing the dialogs that the answer opens in turn.
+    ''' </summary>
     Private Sub Close_Dialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not f.Modal OrElse Not f.Visible OrElse Handled.Contains(f) Then Continue For
-            Handled.Add(f)
             Dim text As Object = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
             If text IsNot Nothing Then
                 Messages.Add(CStr(text))
                 f.Close()
-            Else
-                Messages.Add(f.Text)
-                If Answers.Count > 0 Then Answers.Dequeue()(f)
-                If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                Continue For
             End If
-            Handled.Remove(f)
+            Messages.Add(f.Text)
+            Handled.Add(f)
+            Dim answer As Action(Of Form) = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
+            f.BeginInvoke(New Action(Sub()
+                                         Try
+                                             answer?.Invoke(f)
+                                         Catch ex As Exception
+                                             Answer_Failure = ex
+                                         End Try
+                                         If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                                         Handled.Remove(f)
+                                     End Sub))
         Next
     End Sub
 
