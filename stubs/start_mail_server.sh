@@ -11,13 +11,19 @@ SUDO=""
 
 grep -q "^127.0.0.1 mail.bravelor.com$" /etc/hosts || echo "127.0.0.1 mail.bravelor.com" | $SUDO tee -a /etc/hosts >/dev/null
 
-tls=$(mktemp -d)
-openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj "/CN=mail.bravelor.com" \
+# One certificate, made once and kept: Mono picks the first trusted one of a subject, so a second
+# one for mail.bravelor.com would not be trusted.
+tls=${XDG_CACHE_HOME:-$HOME/.cache}/convtext-mail-stand-in
+mkdir -p "$tls"
+[ -s "$tls/cert.pem" ] || openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=mail.bravelor.com" \
     -addext "subjectAltName=DNS:mail.bravelor.com" -keyout "$tls/key.pem" -out "$tls/cert.pem" 2>/dev/null
 cert-sync --quiet --user "$tls/cert.pem"
 
 mkdir -p "$folder"
-$SUDO pkill -f "$here/mail_server.py" || true
+if pgrep -f "$here/mail_server.py" >/dev/null; then
+    $SUDO pkill -f "$here/mail_server.py"
+    while pgrep -f "$here/mail_server.py" >/dev/null; do sleep 0.1; done
+fi
 nohup $SUDO /usr/bin/python3 "$here/mail_server.py" "$tls/cert.pem" "$tls/key.pem" "$folder" 127.0.0.1 587 \
     > "$tls/server.log" 2>&1 &
 for _ in $(seq 100); do
