@@ -71,11 +71,7 @@ Public Class FileListTests
     Public Sub Convert_replaces_in_the_checked_file_while_another_file_is_shown()
         Ui.Run(Sub()
                    List_Files(Folder)
-                   Click_Cell(1, Row_Of("a.txt"))
-                   Click_Cell(2, Row_Of("utf8.txt"))
-                   Forms.frm_FileList.cmb_Before.Text = "foo"
-                   Forms.frm_FileList.cmb_After.Text = "BAZ"
-                   Forms.frm_FileList.btn_Convert.PerformClick()
+                   Convert("a.txt", shown:="utf8.txt")
                    Dim grid As DataGridView = Forms.frm_FileList.dgv_FileList
                    Assert.Equal("Hello world" & vbCrLf & "BAZ bar BAZ", File.ReadAllText(CStr(grid(6, Row_Of("a.txt")).Value)))
                    Assert.Equal(Japanese_Text & vbLf, File.ReadAllText(CStr(grid(6, Row_Of("utf8.txt")).Value)))

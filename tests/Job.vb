@@ -77,10 +77,11 @@ Public Module Job
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Checks one file in the list and converts "foo" to "BAZ" in the checked files.</summary>
-    Public Sub Convert(name As String)
+    ''' <summary>Checks one file in the list, shows another if named, and converts "foo" to "BAZ" in the checked files.</summary>
+    Public Sub Convert(name As String, Optional shown As String = Nothing)
         With Forms.frm_FileList
             Click_Cell(1, Row_Of(name))
+            If shown IsNot Nothing Then Click_Cell(2, Row_Of(shown))
             .cmb_Before.Text = "foo"
             .cmb_After.Text = "BAZ"
             .btn_Convert.PerformClick()
