@@ -108,11 +108,11 @@ Public Class cls_MySettings : Inherits ConvText.frm_Main
         End If
         My.Settings.input_Extensions = My.Forms.frm_Main.txt_Input_Extensions.Text
 
-        ' フォント
-        My.Settings.frm_FileList_Font = My.Forms.frm_FileList.rtx_FileContents.Font
-
-        ' SplitContainer１
-        My.Settings.frm_FileList_SplitterDistance = My.Forms.frm_FileList.SplitContainer1.SplitterDistance
+        ' フォント and SplitContainer１: only while the list is open; a closed list has saved its own.
+        If Application.OpenForms("frm_FileList") IsNot Nothing Then
+            My.Settings.frm_FileList_Font = My.Forms.frm_FileList.rtx_FileContents.Font
+            My.Settings.frm_FileList_SplitterDistance = My.Forms.frm_FileList.SplitContainer1.SplitterDistance
+        End If
 
         ' Without Save, the changes are lost at exit.
         My.Settings.Save()

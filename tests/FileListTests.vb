@@ -132,14 +132,17 @@ Public Class FileListTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Settings_are_written_at_close_and_read_at_start()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub Settings_are_written_at_close_and_read_at_start(listClosedFirst As Boolean)
         Ui.Run(Sub()
                    List_Files(Folder)
                    Forms.frm_Main.chk_CSV.Checked = True
                    Forms.frm_FileList.rtx_FileContents.Font = New Drawing.Font("IPAGothic", 15.0!)
+                   If listClosedFirst Then Forms.frm_FileList.Close()
                    Forms.frm_Main.Close()
-                   Forms.frm_FileList.Close()
+                   If Not listClosedFirst Then Forms.frm_FileList.Close()
                    Settings.Reload()
 
                    Forms.frm_Main.Show()
