@@ -43,8 +43,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub Line_breaks_are_told_apart()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "convtext_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        Dim folder As String = Make_Folder()
         Dim texts As New Dictionary(Of String, String) From {
             {"crlf.txt", "a" & vbCrLf & "b"}, {"cr.txt", "a" & vbCr & "b"}, {"lf.txt", "a" & vbLf & "b"}, {"none.txt", "ab"}}
         For Each t In texts
