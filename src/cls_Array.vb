@@ -12,8 +12,9 @@ Public Class cls_Array
     ''' </summary>
     Public Sub prc_Store_AryExtention()
 
-        ' Restarts at 0 so each call rebuilds the list from the first slot.
+        ' Restarts at 0 with an empty list so each call rebuilds it from the first slot.
         idx = 0
+        frm_Main.AryExtention = New String() {}
         prc_Store_CheckBox_Ext()
         prc_Store_Input_Ext()
 

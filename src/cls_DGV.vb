@@ -76,7 +76,7 @@ Public Class cls_DGV
     ''' </summary>
     Public Sub prc_Clear_dgv_FileList()
 
-        If frm_FileList.dgv_FileList.Rows.Count > 1 Then
+        If frm_FileList.dgv_FileList.Rows.Count > 0 Then
             For i = 0 To frm_FileList.dgv_FileList.Rows.Count - 1
                 ' Rows.Count is read once when the loop starts, so removing row 0 that many times
                 ' removes every row counted.
@@ -170,9 +170,9 @@ Public Class cls_DGV
         End If
 
         '3:文字コード
-        frm_FileList.dgv_FileList(3, myRow).Value = encode.BodyName
+        frm_FileList.dgv_FileList(3, myRow).Value = encode?.BodyName
         '9:エンコード
-        frm_FileList.dgv_FileList(9, myRow).Value = encode.EncodingName
+        frm_FileList.dgv_FileList(9, myRow).Value = encode?.EncodingName
 
     End Sub
 

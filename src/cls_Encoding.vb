@@ -127,7 +127,7 @@ Public Class cls_Encoding
                     'JIS_0208 1983
                     'JIS
                     Return System.Text.Encoding.GetEncoding(50220)
-                ElseIf b2 = &H28 AndAlso b3 = &H42 OrElse b3 = &H4A Then
+                ElseIf b2 = &H28 AndAlso (b3 = &H42 OrElse b3 = &H4A) Then
                     'JIS_ASC
                     'JIS
                     Return System.Text.Encoding.GetEncoding(50220)

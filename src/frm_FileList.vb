@@ -131,6 +131,7 @@ Public Class frm_FileList
         Next i
 
         lbl_CheckedCnt.Text = Format(cnt, "#,0") & " 個 選択"
+        Me.ResumeLayout()
 
     End Sub
 

@@ -101,13 +101,22 @@ Public Class frm_Main
         ' 対象拡張子を Array に格納
         cls_Array.prc_Store_AryExtention()
         ' 対象ファイルを Array に格納
-        If rbt_Level_All.Checked Then
-            ' Reachable only with a license: grp_FolderLevel is disabled otherwise, and
-            ' rbt_Level_Zero is checked by default.
-            AryFileName = IO.Directory.GetFiles(txt_SelectedFolder.Text, "*", IO.SearchOption.AllDirectories)        ' 配下の全てのレベルのディレクトリ
-        Else
-            AryFileName = IO.Directory.GetFiles(txt_SelectedFolder.Text, "*", IO.SearchOption.TopDirectoryOnly)     ' 現在のディレクトリのみ
-        End If
+        Try
+            If rbt_Level_All.Checked Then
+                ' Reachable only with a license: grp_FolderLevel is disabled otherwise, and
+                ' rbt_Level_Zero is checked by default.
+                AryFileName = IO.Directory.GetFiles(txt_SelectedFolder.Text, "*", IO.SearchOption.AllDirectories)        ' 配下の全てのレベルのディレクトリ
+            Else
+                AryFileName = IO.Directory.GetFiles(txt_SelectedFolder.Text, "*", IO.SearchOption.TopDirectoryOnly)     ' 現在のディレクトリのみ
+            End If
+        Catch ex As Exception
+            ' A folder that cannot be read, such as a subfolder without access rights, ends the run
+            ' with the wait message cleared and the list's events enabled again.
+            MessageBox.Show(ex.Message & vbCr & "フォルダーを読み込めません。", Text)
+            lbl_Msg_Wait.Text = ""
+            IsIgnoreEvent = False
+            Exit Sub
+        End Try
         ' テンポラリーフォルダーを作成、現在の全てのファイルをコピー
         cls_FileIO.prc_Create_TempFolder_Root()
         ' dgv_fileList

@@ -202,7 +202,7 @@ Partial Class frm_SendMail
         Me.txt_Memo.Margin = New System.Windows.Forms.Padding(2)
         Me.txt_Memo.Multiline = True
         Me.txt_Memo.Name = "txt_Memo"
-        Me.txt_Memo.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        Me.txt_Memo.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txt_Memo.Size = New System.Drawing.Size(506, 260)
         Me.txt_Memo.TabIndex = 5
         Me.ToolTip1.SetToolTip(Me.txt_Memo, "北窓舎への連絡事項などを入力してください。")

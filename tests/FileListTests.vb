@@ -7,11 +7,13 @@ Public Class FileListTests
 
     <Fact>
     Public Sub Lists_the_matching_files_with_their_encodings_and_temp_copies()
+        File.WriteAllBytes(Path.Combine(Folder, "bin.txt"), {&H41, &H1, &H42})
         Ui.Run(Sub()
                    List_Files(Folder)
                    Dim grid As DataGridView = Forms.frm_FileList.dgv_FileList
                    Assert.True(Forms.frm_FileList.Visible)
-                   Assert.Equal(3, grid.Rows.Count)
+                   Assert.Equal(4, grid.Rows.Count)
+                   Assert.Null(grid(3, Row_Of("bin.txt")).Value)
                    Dim expected = {({"a.txt", "us-ascii", "US-ASCII"}), ({"sjis.txt", "iso-2022-jp", "Japanese (Shift-JIS)"}), ({"utf8.txt", "utf-8", "Unicode (UTF-8)"})}
                    For Each e In expected
                        Dim row As Integer = Row_Of(e(0))
@@ -19,6 +21,13 @@ Public Class FileListTests
                        Assert.Equal(e(2), grid(9, row).Value)
                        Assert.Equal(File.ReadAllBytes(Path.Combine(Folder, e(0))), File.ReadAllBytes(CStr(grid(6, row).Value)))
                    Next
+
+                   Dim one As String = Path.Combine(Folder, "one")
+                   Directory.CreateDirectory(one)
+                   File.WriteAllText(Path.Combine(one, "a.txt"), Ascii_Text)
+                   List_Files(one)
+                   Forms.cls_DGV.prc_Clear_dgv_FileList()
+                   Assert.Equal(0, Forms.frm_FileList.dgv_FileList.Rows.Count)
                End Sub)
     End Sub
 
