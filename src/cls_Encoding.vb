@@ -74,7 +74,7 @@ Public Class cls_Encoding
         Dim b2 As Byte
         Dim b3 As Byte
         Dim b4 As Byte
-        Dim flagSJIS2B As Boolean = False
+        Dim flagBinary As Boolean = False
 
         '1バイト文字のみか調査
         Dim i As Integer
@@ -84,14 +84,14 @@ Public Class cls_Encoding
             ' byte up to 7F returns UTF-16 LE at once; otherwise any such byte makes the result
             ' Nothing.
             If (b1 <= &H6 OrElse b1 = &H7F) OrElse b1 = &HFF Then
-                flagSJIS2B = True
+                flagBinary = True
                 If b1 = &H0 AndAlso i < byteLen - 1 AndAlso bytes(i + 1) <= &H7F Then
                     'Unicode
                     Return System.Text.Encoding.Unicode
                 End If
             End If
         Next i
-        If flagSJIS2B Then
+        If flagBinary Then
             Return Nothing
         End If
 
@@ -154,9 +154,9 @@ Public Class cls_Encoding
         ' Each counter totals the bytes that fit Shift_JIS, EUC-JP or UTF-8 multi-byte patterns.
         ' After a match, i is advanced past it so those bytes are not counted again in the same
         ' pass.
-        Dim sjisbad As Integer = 0
-        Dim euc_jpbad As Integer = 0
-        Dim utf8bad As Integer = 0
+        Dim sjisScore As Integer = 0
+        Dim euc_jpScore As Integer = 0
+        Dim utf8Score As Integer = 0
 
         For i = 0 To byteLen - 2
             b1 = bytes(i)
@@ -164,7 +164,7 @@ Public Class cls_Encoding
             If ((&H81 <= b1 AndAlso b1 <= &H9F) OrElse (&HE0 <= b1 AndAlso b1 <= &HFC)) AndAlso _
                 ((&H40 <= b2 AndAlso b2 <= &H7E) OrElse (&H80 <= b2 AndAlso b2 <= &HFC)) Then
                 'SHIFT_JIS
-                sjisbad += 2
+                sjisScore += 2
                 i += 1
             End If
         Next i
@@ -176,14 +176,14 @@ Public Class cls_Encoding
                 (&HA1 <= b2 AndAlso b2 <= &HFE) OrElse _
             b1 = &H8E AndAlso (&HA1 <= b2 AndAlso b2 <= &HDF) Then
                 'EUC_JP
-                euc_jpbad += 2
+                euc_jpScore += 2
                 i += 1
             ElseIf i < byteLen - 2 Then
                 b3 = bytes(i + 2)
                 If b1 = &H8F AndAlso (&HA1 <= b2 AndAlso b2 <= &HFE) AndAlso _
                 (&HA1 <= b3 AndAlso b3 <= &HFE) Then
                     'EUC_JP
-                    euc_jpbad += 3
+                    euc_jpScore += 3
                     i += 2
                 End If
             End If
@@ -196,13 +196,13 @@ Public Class cls_Encoding
             If (&HC0 <= b1 AndAlso b1 <= &HDF) AndAlso _
                 (&H80 <= b2 AndAlso b2 <= &HBF) Then
                 'UTF-8
-                utf8bad += 2
+                utf8Score += 2
                 i += 1
             ElseIf i < byteLen - 2 Then
                 b3 = bytes(i + 2)
                 If (&HE0 <= b1 AndAlso b1 <= &HEF) AndAlso (&H80 <= b2 AndAlso b2 <= &HBF) AndAlso (&H80 <= b3 AndAlso b3 <= &HBF) Then
                     'UTF-8
-                    utf8bad += 3
+                    utf8Score += 3
                     i += 2
                 End If
             End If
@@ -211,13 +211,13 @@ Public Class cls_Encoding
         ' The strictly highest total wins, and a tie returns Nothing. For example, UTF-8 "あ" (E3
         ' 81 82) scores UTF-8 3, Shift_JIS 2 (E3 81 forms a pair) and EUC-JP 0, so UTF-8 is
         ' chosen.
-        If euc_jpbad > sjisbad AndAlso euc_jpbad > utf8bad Then
+        If euc_jpScore > sjisScore AndAlso euc_jpScore > utf8Score Then
             'EUC_JP
             Return System.Text.Encoding.GetEncoding(51932)
-        ElseIf sjisbad > euc_jpbad AndAlso sjisbad > utf8bad Then
+        ElseIf sjisScore > euc_jpScore AndAlso sjisScore > utf8Score Then
             'SHIFT_JIS
             Return System.Text.Encoding.GetEncoding(932)
-        ElseIf utf8bad > euc_jpbad AndAlso utf8bad > sjisbad Then
+        ElseIf utf8Score > euc_jpScore AndAlso utf8Score > sjisScore Then
             'UTF-8
             Return System.Text.Encoding.UTF8
         End If
