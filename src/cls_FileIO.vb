@@ -133,19 +133,17 @@ Public Class cls_FileIO
             wkFileNameWoExt = wkFileNameWoExt + "(1)"
         Else
             'バックアップファイルの連番の最大値を取得する
-            Dim interator As Integer = 0
-            Dim saveInterator As Integer = 0
-            Dim maxInterator As Integer = 0
+            Dim seq As Integer = 0
+            Dim maxSeq As Integer = 0
             For Each aFile In backupFiles
                 '最後に追加した連番を取得する
-                interator = fnc_GetSeq(Path.GetFileNameWithoutExtension(aFile))
-                If interator > saveInterator Then
-                    maxInterator = interator
-                    saveInterator = interator
+                seq = fnc_GetSeq(Path.GetFileNameWithoutExtension(aFile))
+                If seq > maxSeq Then
+                    maxSeq = seq
                 End If
             Next
             'ファイル名に連番を付与する
-            wkFileNameWoExt = wkFileNameWoExt + "(" + (maxInterator + 1).ToString + ")"
+            wkFileNameWoExt = wkFileNameWoExt + "(" + (maxSeq + 1).ToString + ")"
         End If
 
         'バックアップファイル名の設定
