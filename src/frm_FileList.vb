@@ -80,7 +80,7 @@ Public Class frm_FileList
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
 
         Dim Top_CaptionHeight As Integer = SystemInformation.CaptionHeight
-        Dim label As Integer
+        Dim labelWidth As Integer
 
         With pnl_Main
             .Location = New Point(Top_CaptionHeight, 0)
@@ -97,8 +97,8 @@ Public Class frm_FileList
         pnl_Bottom.Size = New Size(StatusStrip1.Width - 20, StatusStrip1.Height - 1)
 
         ' The message width follows the label plus combo box, 96 + 240 = 336 at designer sizes.
-        label = lbl_After.Width + cmb_After.Width
-        lbl_Msg_Preview.Size = New Size(label, 60)
+        labelWidth = lbl_After.Width + cmb_After.Width
+        lbl_Msg_Preview.Size = New Size(labelWidth, 60)
 
     End Sub
 
@@ -148,7 +148,7 @@ Public Class frm_FileList
         If hitCol = 1 Then
             prc_CheckBox(hitRow)
             ' fnc_IsChecked also refreshes the selected-count label.
-            Dim isChecked As Boolean = fnc_IsChecked()
+            fnc_IsChecked()
         End If
 
         prc_Check_Color()
@@ -282,7 +282,7 @@ Public Class frm_FileList
 
     Private Function fnc_Detect_CRLF(filename As String) As String
 
-        Dim sr As Object
+        Dim sr As StreamReader
 
         ' This always reads with the system default code page, whatever encoding column 3 holds
         ' for the file.
@@ -558,7 +558,7 @@ Public Class frm_FileList
 
     Private Sub cmb_After_Leave(sender As Object, e As EventArgs) Handles cmb_After.Leave
 
-        Dim str As Object = cmb_After.Text
+        Dim str As String = cmb_After.Text
         Dim bln As Boolean = True
 
         If str <> "" Then
