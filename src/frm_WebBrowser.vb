@@ -9,7 +9,7 @@ Public Class frm_WebBrowser
         lbl_Please_Wait.Visible = False
     End Sub
 
-    Private Sub btnCanGoBack_Click(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.Click
+    Private Sub btn_Browser_GoBack_Click(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.Click
         If WebBrowser1.CanGoBack Then
             WebBrowser1.GoBack()
         Else
@@ -30,7 +30,7 @@ Public Class frm_WebBrowser
             ' Mono has no ActiveX browser and refuses the reference; that counts as Nothing below.
         End Try
         ' The slider value, 50 to 150, is the zoom percentage; 100 is normal size.
-        Dim flag As Object = TrackBar_Browser.Value
+        Dim zoom As Object = TrackBar_Browser.Value
         ' ActiveXInstance is Nothing until the native browser exists, so earlier slider changes
         ' are not applied.
         If objWB Is Nothing Then
@@ -40,15 +40,15 @@ Public Class frm_WebBrowser
         ' IWebBrowser2 is not public in System.Windows.Forms, so it is looked up by name; if
         ' absent, GetType returns Nothing and Invoke below throws.
         Dim t = asmb.GetType("System.Windows.Forms.UnsafeNativeMethods+IWebBrowser2")
-        Dim args = New Object() {63, 0, flag, IntPtr.Zero}
+        Dim args = New Object() {63, 0, zoom, IntPtr.Zero}
         t.GetMethod("ExecWB").Invoke(objWB, Reflection.BindingFlags.InvokeMethod, Nothing, args, Nothing)
     End Sub
 
-    Private Sub btn_Browser_Refresh_MouseEnter(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseEnter
+    Private Sub btn_Browser_GoBack_MouseEnter(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseEnter
         btn_Browser_GoBack.BackColor = Color.Yellow 'マウスに反転するように色をセット
     End Sub
 
-    Private Sub btn_Browser_Refresh_MouseLeave(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseLeave
+    Private Sub btn_Browser_GoBack_MouseLeave(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseLeave
         btn_Browser_GoBack.BackColor = Color.Gainsboro '色を元に戻す
     End Sub
 End Class
