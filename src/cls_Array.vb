@@ -75,7 +75,7 @@ Public Class cls_Array
                 ReDim Preserve .AryExtention(idx) '配列の要素数を加算する
                 ' A single extension goes into the current slot without advancing idx, since
                 ' nothing follows it.
-                .AryExtention(idx) = wkExt.Substring(0, wkExt.Length).ToUpper
+                .AryExtention(idx) = wkExt.ToUpper
             Else
                 Dim wkPosi As Integer
                 Dim wkstrExt As String

@@ -185,13 +185,13 @@ Public Class frm_Main
         End If
     End Sub
     Private Sub txt_Input_Extensions_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_Input_Extensions.KeyPress
-        ' Only ASCII digits, ASCII letters, ';' and Backspace (ChrW(8)) get through; every other
+        ' Only ASCII digits, ASCII letters, ';' and Backspace get through; every other
         ' key is swallowed.
         If ((e.KeyChar >= "0" And e.KeyChar <= "9") OrElse
              (e.KeyChar >= "a" And e.KeyChar <= "z") OrElse
              (e.KeyChar >= "A" And e.KeyChar <= "Z") OrElse
              e.KeyChar = ";" OrElse
-             e.KeyChar = ChrW(8)) Then
+             e.KeyChar = ControlChars.Back) Then
         Else
             e.Handled = True
         End If
