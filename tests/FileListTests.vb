@@ -1,6 +1,6 @@
 Imports System.Text
 
-''' <summary>The file list's jobs, through the main window and the list as the program joins them.</summary>
+''' <summary>What the file list does, through the main window and the list as the program joins them.</summary>
 Public Class FileListTests
 
     Private ReadOnly Folder As String = Make_Folder()

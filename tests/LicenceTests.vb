@@ -1,4 +1,4 @@
-''' <summary>The licence jobs, tried from the refusing side: no test makes a key or holds a licence.</summary>
+''' <summary>Licence ordering and registration, tried from the refusing side: no test makes a key or holds a licence.</summary>
 Public Class LicenceTests
 
     Private Const Wrong_Key_Message As String = "入力された値が正しくありません。ご確認下さい。"

@@ -1,6 +1,6 @@
 Imports System.Text
 
-''' <summary>The rules that the file-list jobs rest on.</summary>
+''' <summary>The rules that listing, converting and saving rest on.</summary>
 Public Class RuleTests
 
     <Theory>

@@ -5,7 +5,7 @@ Imports System.Text
 ''' What the tests do as a user would: a folder of sample files, the main window's 一覧表示, and
 ''' mouse clicks handed to a control's own mouse handlers.
 ''' </summary>
-Public Module Job
+Public Module User_Actions
 
     Public Const Ascii_Text As String = "Hello world" & vbCrLf & "foo bar foo"
     Public Const Japanese_Text As String = "日本語のテキスト foo"
