@@ -12,7 +12,7 @@ Public Class cls_MySettings : Inherits ConvText.frm_Main
             My.Forms.frm_Main.Location = New Point(50, 50)
             My.Forms.frm_FileList.Location = New Point(My.Forms.frm_Main.Left + My.Forms.frm_Main.Width, My.Forms.frm_Main.Top)
         Else
-            My.Forms.frm_Main.Location = New Point(My.Settings.frm_Main_Location)
+            My.Forms.frm_Main.Location = My.Settings.frm_Main_Location
         End If
 
         ' チェックボックス
@@ -123,13 +123,13 @@ Public Class cls_MySettings : Inherits ConvText.frm_Main
         If My.Settings.frm_FileList_Location.X <= 0 Then
             My.Forms.frm_FileList.Location = New Point(My.Forms.frm_Main.Left + My.Forms.frm_Main.Width, My.Forms.frm_Main.Top)
         Else
-            My.Forms.frm_FileList.Location = New Point(My.Settings.frm_FileList_Location)
+            My.Forms.frm_FileList.Location = My.Settings.frm_FileList_Location
         End If
         ' A height under 100 counts as unsaved and falls back to the form's MinimumSize.
         If My.Settings.frm_FileList_Size.Height < 100 Then
             My.Forms.frm_FileList.Size = My.Forms.frm_FileList.MinimumSize
         Else
-            My.Forms.frm_FileList.Size = New Size(My.Settings.frm_FileList_Size)
+            My.Forms.frm_FileList.Size = My.Settings.frm_FileList_Size
         End If
 
         ' SplitContainer

@@ -17,7 +17,7 @@ Public Class frm_ComboBox
             ' Any CmbName other than Before or After leaves the list empty.
             Case "Before"
                 lbl_CmbName.Text = "変換前の文字"
-                Me.Location() = New Point(MousePosition)
+                Me.Location = MousePosition
 
                 For i As Integer = 0 To frm_FileList.cmb_Before.Items.Count - 1
                     cmb_BefreAfter.Items.Add(frm_FileList.cmb_Before.Items(i))
@@ -25,7 +25,7 @@ Public Class frm_ComboBox
 
             Case "After"
                 lbl_CmbName.Text = "変換後の文字"
-                Me.Location() = New Point(MousePosition)
+                Me.Location = MousePosition
 
                 For i As Integer = 0 To frm_FileList.cmb_After.Items.Count - 1
                     cmb_BefreAfter.Items.Add(frm_FileList.cmb_After.Items(i))
