@@ -103,7 +103,6 @@ Public Class cls_DGV
                     With frm_FileList.dgv_FileList
                         .Rows.Add()
                         .Item(0, idx).Value = frm_Main.AryFileName(i) 'ファイルパス
-                        Dim wkfileFullPath As String = frm_Main.AryFileName(i)
                         .Item(1, idx).Value = False
                         '2:表示用ファイルパス
                         .Item(2, idx).Value = .Item(0, idx).Value.ToString.Replace(frm_Main.txt_SelectedFolder.Text, "")
