@@ -101,15 +101,18 @@ Public Class cls_FileIO
     ''' </summary>
     Public Sub prc_Read_File_Encoding(ByVal fileName As String, ByVal encBodyName As String)
         Dim sr As StreamReader
-        If encBodyName = "iso-2022-jp" Then
-            sr = New StreamReader(fileName, System.Text.Encoding.GetEncoding("shift_jis"))
-        Else
-            sr = New StreamReader(fileName, System.Text.Encoding.GetEncoding(encBodyName))
-        End If
+        sr = New StreamReader(fileName, fnc_Get_Encoding(encBodyName))
         frm_FileList.rtx_FileContents.Text = sr.ReadToEnd()
         '終了処理
         sr.Close()
     End Sub
+
+    ''' <summary>
+    ''' 列3の文字コード名のEncoding。Shift_JISのBodyNameは"iso-2022-jp"なので、shift_jisとして読み書きする
+    ''' </summary>
+    Public Function fnc_Get_Encoding(ByVal encBodyName As String) As Encoding
+        Return Encoding.GetEncoding(If(encBodyName = "iso-2022-jp", "shift_jis", encBodyName))
+    End Function
 
     ''' <summary>
     ''' 置換実行前にバックアップを実行する

@@ -441,12 +441,12 @@ Public Class frm_FileList
 
                     Dim StreamWriterObj As StreamWriter
                     Dim str As String = CStr(dgv_FileList(3, i).Value)
-                    ' An empty encoding name falls back to the system default code page. Shift_JIS's
-                    ' body name is "iso-2022-jp", so it is written as shift_jis, as prc_Read_File_Encoding reads it.
+                    ' An empty encoding name falls back to the system default code page; any other is
+                    ' written in the encoding that prc_Read_File_Encoding read it with.
                     If str = "" Then
                         StreamWriterObj = New StreamWriter(Tempfile, False, Encoding.Default)
                     Else
-                        StreamWriterObj = New StreamWriter(Tempfile, False, Encoding.GetEncoding(If(str = "iso-2022-jp", "shift_jis", str)))
+                        StreamWriterObj = New StreamWriter(Tempfile, False, cls_FileIO.fnc_Get_Encoding(str))
                     End If
                     StreamWriterObj.Write(rtx_FileContents.Text)
                     StreamWriterObj.Close()
