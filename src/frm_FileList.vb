@@ -163,6 +163,7 @@ Public Class frm_FileList
         ' the file just read.
         Dim hitRow As Integer = dgv_FileList.CurrentRow.Index
         prc_Show_FileContents(hitRow, CStr(dgv_FileList(6, hitRow).Value))
+        If IsDisposed Then Exit Sub   ' the file could not be shown and the list was closed
         prc_Check_Color()
 
         lbl_Msg_Encoding.Text = CStr(dgv_FileList(9, hitRow).Value)

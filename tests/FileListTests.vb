@@ -42,6 +42,13 @@ Public Class FileListTests
                        Assert.Equal("Unicode (UTF-8)    [LF]", .lbl_Msg_Encoding.Text)
                        Assert.Equal("( 12 文字）", .lbl_CharCnt.Text)
                    End With
+
+                   File.WriteAllBytes(Path.Combine(Folder, "bin.txt"), {&H41, &H1, &H2, &H42})
+                   List_Files(Folder)
+                   Click_Cell(2, Row_Of("bin.txt"))
+                   Assert.Contains("ファイルを表示できません。", Ui.Messages.Last())
+                   Assert.False(Forms.frm_FileList.Visible)
+                   Assert.True(Forms.frm_Main.Visible)
                End Sub)
     End Sub
 
